@@ -1,0 +1,229 @@
+Module Module3
+    ' -------------------
+    Public cx, cy, cz As Double ' !axis unit vector
+    ''' <summary>
+    ''' u and v are the screen's horizontal and vertical directions in 3D. Each point below is
+    ''' projected by dotting it with them.
+    ''' </summary>
+    Public ux, uy, uz As Double ' !picture coordinate ste
+    Public vx, vy, vz As Double
+    Public Dx, Dy As Double
+    Public Ncase As Integer
+    Public CasePos As Integer
+    Public Nbase As Integer
+    Public Uscale, Vscale As Double
+    Public ScaleCoef As Double
+
+    Public BaseProb(5) As Double
+    Public ComProb(30, 30) As Double
+    Public TotalProb(30) As Double
+    Public Prb(5) As Double
+
+    Public Lambda, myu, Sig2 As Double
+    Public Nprb As Integer = 4
+    ' --------------------------------------------------------------------------
+    Public Nstep As Integer = 0 ' i.e start at zeroth step
+    Public Nchild, Nparent As Integer
+    ' --------------------------------------------------------------------------
+    Public dXold As Integer
+    Public Children(300) As Integer
+
+    ''' <summary>
+    ''' The parameters shadow the module-level cx, cy, cz, which stay unchanged. c should be a unit
+    ''' view direction not parallel to z; for cz = ±1, dd is zero.
+    ''' </summary>
+    Sub uvaxis(ByVal cx As Double, ByVal cy As Double, ByVal cz As Double)
+        Dim zmat(3, 3) As Double ' define 2x2 matrix
+        Dim aa, bb, cc, dd As Double
+        ' v is the z axis with its part along c removed, then normalized, so it points up on
+        ' screen.
+        aa = -cx * cz
+        bb = -cy * cz
+        cc = 1.0 - cz * cz
+        dd = Math.Sqrt(aa * aa + bb * bb + cc * cc)
+        vx = aa / dd
+        vy = bb / dd
+        vz = cc / dd
+
+        zmat(1, 1) = cx
+        zmat(1, 2) = cy
+        zmat(2, 1) = vy * cz - cy * vz
+        zmat(2, 2) = -(vx * cz - cx * vz)
+
+        ' After normalizing, the determinant only fixes the sign: u is ±(-cy, cx, 0), horizontal
+        ' and perpendicular to c.
+        ux = -zmat(1, 2) / (zmat(1, 1) * zmat(2, 2) - zmat(1, 2) * zmat(2, 1))
+        uy = zmat(1, 1) / (zmat(1, 1) * zmat(2, 2) - zmat(1, 2) * zmat(2, 1))
+        uz = 0.0
+
+        dd = Math.Sqrt(ux * ux + uy * uy + uz * uz)
+
+        ux = ux / dd
+        uy = uy / dd
+        uz = uz / dd
+
+    End Sub
+
+    '------------------------------------------
+
+    Sub axisDistribution(ByVal g As Drawing.Graphics)
+        Dim pn As New Pen(Color.Black, 2)
+        Dim fnt As New Font("MS UI Gothic", 14.0)
+        Dim br As New SolidBrush(Color.Blue)
+
+        '------x axis
+        Dim Q1, A As Double
+        Dim vcu, vcv, vcz As Double
+        Dim AxsQ, AxsAa As Point
+        Dim cap As String
+        Dim WX, WY As Integer
+
+        ' --------------------------
+        '-----x軸
+        Q1 = 1.0 : A = 0.0 : vcz = 0.0
+        ' Screen offset of a 3D point is (p·u, p·v). Screen y is then flipped against Boxh.
+        vcu = Q1 * ux + A * uy + vcz * uz
+        vcv = Q1 * vx + A * vy + vcz * vz
+
+        Dim scaleX = vcu * Xl
+        Dim scaleY = vcv * Xl
+
+        AxsQ = New Point(xo, Boxh - yo)
+        AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
+        g.DrawLine(pn, AxsQ, AxsAa)
+
+        WX = scaleX + xo - 40
+        WY = Boxh - (yo + scaleY - 20)
+        cap = "N"
+        g.DrawString(cap, fnt, br, WX, WY)
+
+        ' ---------------------------
+        '------y 軸
+        Q1 = 0.0 : A = 1.0 : vcz = 0.0
+        vcu = Q1 * ux + A * uy + vcz * uz
+        vcv = Q1 * vx + A * vy + vcz * vz
+
+        scaleX = vcu * Yl : scaleY = vcv * Yl
+        AxsQ = New Point(xo, Boxh - yo)
+        AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
+        g.DrawLine(pn, AxsQ, AxsAa)
+
+        WX = scaleX + xo - 150
+        WY = Boxh - (yo + scaleY + 30)
+        cap = "購買数"
+        g.DrawString(cap, fnt, br, WX, WY)
+        '--------------------------------
+
+        ' --------------------------
+        '-----z軸
+        Q1 = 0.0 : A = 0.0 : vcz = 1.0
+        vcu = Q1 * ux + A * uy + vcz * uz
+        vcv = Q1 * vx + A * vy + vcz * vz
+
+        scaleX = vcu * Zl : scaleY = vcv * Zl
+        AxsQ = New Point(xo, Boxh - yo)
+        AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
+        g.DrawLine(pn, AxsQ, AxsAa)
+
+        WX = scaleX + xo - 50
+        WY = Boxh - (yo + scaleY + 20)
+        cap = "確率　P(x)"
+        g.DrawString(cap, fnt, br, WX, WY)
+        '--------------------------------
+
+        Ncase = 14
+        Dx = Xl / Ncase
+        ' Both floor axes use the same cell size so the grid is not skewed.
+        Dy = Dx
+        pn = New Pen(Color.FromArgb(255, 150, 150, 150), 2)
+        pn.DashStyle = Drawing2D.DashStyle.Dash
+
+        Dim I, J As Integer
+        Dim uu, vv As Double
+
+        '------day grid
+        For I = 1 To Ncase
+            Q1 = I : A = 0 : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
+            Q1 = I : A = Ncase : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            AxsAa = New Point(xo + uu, Boxh - (yo + vv))
+            g.DrawLine(pn, AxsQ, AxsAa)
+        Next I
+
+        '------CAPTION 1
+        For I = 0 To Ncase
+            Q1 = I : A = 0 : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            WX = xo + uu - 15 : WY = (Boxh - (yo + vv)) + 5
+            cap = I
+            g.DrawString(cap, fnt, br, WX, WY)
+        Next I
+
+        For I = 1 To Ncase
+            Q1 = 0 : A = I : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            WX = xo + uu : WY = (Boxh - (yo + vv)) - 30
+            cap = I
+            g.DrawString(cap, fnt, br, WX, WY)
+            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
+            Q1 = Ncase : A = I : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            AxsAa = New Point(xo + uu, Boxh - (yo + vv))
+            g.DrawLine(pn, AxsQ, AxsAa)
+        Next I
+
+    End Sub
+    ''' <summary>
+    ''' Call after axisDistribution, which sets Dx and Dy; with both at zero, every bar collapses
+    ''' onto the origin.
+    ''' </summary>
+    Sub DrawTotal(ByVal g As Drawing.Graphics)
+        Dim fnt As New Font("MS UI Gothic", 10.0)
+        Dim br As New SolidBrush(Color.Blue)
+        Dim I, J As Integer
+        Dim Q1, A, vcz As Double
+        Dim vcu, vcv As Double
+        Dim uu, vv As Double
+        Dim AxsQ, AxsAa As Point
+        Dim pn As Pen
+        ' ------------------Total Prob
+        For I = 0 To 15
+            TotalProb(I) = 0
+            For J = 0 To 30
+                TotalProb(I) = TotalProb(I) + ComProb(J, I)
+            Next J
+        Next I
+        pn = New Pen(Color.Red, 5)
+
+        For I = 0 To 15
+            '---
+            Q1 = 0 : A = I : vcz = 0
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
+            '---
+            Q1 = 0 : A = I : vcz = TotalProb(I) * ScaleCoef * 0.6
+            vcu = Q1 * ux + A * uy + vcz * uz
+            vcv = Q1 * vx + A * vy + vcz * vz
+            uu = vcu * Dx : vv = vcv * Dy
+            AxsAa = New Point(xo + uu, Boxh - (yo + vv))
+            '---
+            g.DrawLine(pn, AxsQ, AxsAa)
+        Next I
+
+    End Sub
+
+End Module

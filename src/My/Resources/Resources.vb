@@ -1,0 +1,3 @@
+Namespace My.Resources
+
+End Namespace
