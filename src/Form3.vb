@@ -8,7 +8,8 @@ Public Class Form3
 
     ''' <summary>
     ''' Rebuilds the grid of twelve charts on each paint: odd indices fill the top row and even ones
-    ''' the bottom row, so index 2*no-1 sits above 2*no.
+    ''' the bottom row, so index 2*no-1 sits above 2*no. Each new box is brought to the front, so
+    ''' Pic(1..12) hold the boxes that are seen over those of earlier paints.
     ''' </summary>
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 
@@ -39,6 +40,7 @@ Public Class Form3
             Pic(2 * no - 1).Location = New Point(xo + (no - 1) * wd, yo)
             Pic(2 * no - 1).Tag = 2 * no - 1
             Panel1.Controls.Add(Pic(2 * no - 1))
+            Pic(2 * no - 1).BringToFront()
 
 
             Pic(2 * no) = New PictureBox
@@ -47,6 +49,7 @@ Public Class Form3
             Pic(2 * no).Location = New Point(xo + (no - 1) * wd, yo + hgt)
             Pic(2 * no).Tag = 2 * no
             Panel1.Controls.Add(Pic(2 * no))
+            Pic(2 * no).BringToFront()
 
         Next no
 
