@@ -79,6 +79,7 @@ Public Class Form2
                 suc = i & "       " & Math.Round(Pr(i), 2)
                 Box.items.add(suc)
             Next i
+            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
     End Sub
 
@@ -169,6 +170,7 @@ Public Class Form2
                 suc = i & "       " & Math.Round(Pr(i), 2)
                 Box.items.add(suc)
             Next i
+            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
     End Sub
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
@@ -267,6 +269,7 @@ Public Class Form2
                 t1 = Boxh - (yo - 5)
                 Graph.DrawString(suc, Font, BrushJi, s1, t1)
             Next i
+            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
     End Sub
 

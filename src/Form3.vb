@@ -7,11 +7,12 @@ Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the grid of twelve charts on each paint: odd indices fill the top row and even ones
-    ''' the bottom row, so index 2*no-1 sits above 2*no. Each new box is brought to the front, so
-    ''' Pic(1..12) hold the boxes that are seen over those of earlier paints.
+    ''' Builds the grid of twelve charts on the panel's first paint; later paints keep the boxes and
+    ''' their charts. Odd indices fill the top row and even ones the bottom row, so index 2*no-1 sits
+    ''' above 2*no. Each new box is brought to the front, so Pic(1..12) hold the boxes that are seen.
     ''' </summary>
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+        If Panel1.Controls.Contains(Pic(1)) Then Exit Sub
 
         'パネル寸法
         Dim PnlHgt As Integer = Panel1.Height
@@ -71,7 +72,8 @@ Public Class Form3
         NofVariable = 10
 
         ' PicNo is advanced before use, so the first click fills chart 1, which is the chart
-        ' Button3 starts from.
+        ' Button3 starts from. Once all twelve charts are filled, the click does nothing.
+        If PicNo >= NoHgt * NoWid Then Exit Sub
         PicNo = PicNo + 1
 
         Dim no As Integer = Int(Rnd() * 6) + 1
@@ -99,6 +101,7 @@ Public Class Form3
         Next i
 
         DrawFreq(PicNo, MyUnif, NofVariable, g, Pic(PicNo))
+        g.Dispose()
 
 
     End Sub
@@ -123,7 +126,7 @@ Public Class Form3
         Dim sum As Double
 
 
-        If PicNo = 0 Then Exit Sub
+        If PicNo = 0 Then g.Dispose() : myp.Dispose() : Exit Sub
 
         Boxh = PictureBox1.height
         Boxw = PictureBox1.width
@@ -258,6 +261,7 @@ Public Class Form3
         Next no
 
         g.dispose()
+        myp.Dispose()
 
     End Sub
 
@@ -269,11 +273,13 @@ Public Class Form3
         For no = 1 To NoHgt * NoWid
             g = Pic(no).CreateGraphics
             g.Clear(Pic(no).BackColor)
+            g.Dispose()
         Next no
 
 
         g = PictureBox1.creategraphics
         g.Clear(PictureBox1.BackColor)
+        g.Dispose()
         ' Resets the counter so the next distribution is drawn into chart 1 again.
         PicNo = 0
     End Sub

@@ -176,19 +176,21 @@ Module Module2
         '-------y方向のUnitを決定
         Y = -999
         For I = 1 To NofVar
-            If P(I) > Y Then Y = P(I)
+            If P(I - 1) > Y Then Y = P(I - 1)
         Next I
         UnitY = Yl / Y
-        UnitX = Yl * 0.9 / NofVar
+        UnitX = Xl * 0.9 / NofVar
 
         For I = 1 To NofVar
             J = xo + (I - 1) * UnitX
             K = Boxh - yo
             X = xo + I * UnitX - 2
-            ' Screen y grows downward, so bar heights are subtracted from Boxh.
-            Y = Boxh - (yo + P(I) * UnitY)
+            ' P is 0-based, so bar I shows P(I - 1). Screen y grows downward, so bar heights are
+            ' subtracted from Boxh.
+            Y = Boxh - (yo + P(I - 1) * UnitY)
             StickGraph(g, J, K, X, Y, Color.Blue)
         Next I
+        pn.Dispose()
 
     End Sub
     '----------------------------------------------------------
@@ -213,5 +215,6 @@ Module Module2
             YB = y1 - y2
         End If
         g.FillRectangle(bs, XA, YA, XB, YB)
+        bs.Dispose()
     End Sub
 End Module

@@ -135,6 +135,7 @@ Module Module3
         Dx = Xl / Ncase
         ' Both floor axes use the same cell size so the grid is not skewed.
         Dy = Dx
+        pn.Dispose()
         pn = New Pen(Color.FromArgb(255, 150, 150, 150), 2)
         pn.DashStyle = Drawing2D.DashStyle.Dash
 
@@ -183,6 +184,7 @@ Module Module3
             AxsAa = New Point(xo + uu, Boxh - (yo + vv))
             g.DrawLine(pn, AxsQ, AxsAa)
         Next I
+        pn.Dispose() : fnt.Dispose() : br.Dispose()
 
     End Sub
     ''' <summary>
@@ -223,6 +225,7 @@ Module Module3
             '---
             g.DrawLine(pn, AxsQ, AxsAa)
         Next I
+        pn.Dispose() : fnt.Dispose() : br.Dispose()
 
     End Sub
 

@@ -20,6 +20,19 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
+    Public Sub ChartsOutlastARepaintAndAThirteenthGenerateDoesNothing()
+        Dim f = OpenForm3()
+        f.Button1.PerformClick()
+        f.Panel1.Refresh()
+        Assert.Equal(1, PicNo)
+        Assert.Equal(12, f.Panel1.Controls.Count)
+        For n = 2 To 13
+            f.Button1.PerformClick()
+        Next
+        Assert.Equal(12, PicNo)
+    End Sub
+
+    <Fact>
     Public Sub OverlayDrawsTheSumOnlyOnceChartsAreGenerated()
         Dim f = OpenForm3()
         f.Button3.PerformClick()
