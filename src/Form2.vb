@@ -236,12 +236,10 @@ Public Class Form2
                 Next i
                 ListBox3.Items.Add("               確率    " & Pr3(k))
             Next k
-            Dim NofV As Integer
-            NofV = NofV3
-            UnitX = Xl * 0.8 / NofV
+            UnitX = Xl * 0.8 / NofV3
             Dim UnV As Double = -999
             ' Pr3(1) is never assigned and stays 0, so starting at 1 does not change the maximum.
-            For i = 1 To NofV
+            For i = 1 To NofV3
                 If Pr3(i) > UnV Then
                     UnV = Pr3(i)
                 End If
@@ -260,7 +258,7 @@ Public Class Form2
             t1 = Boxh - (yo + Yl + 15)
             Graph.DrawString(suc, Font, BrushJi, s1, t1)
             ' Starts at 2 because no sum can be 1, which leaves the first slot of the axis empty.
-            For i = 2 To NofV
+            For i = 2 To NofV3
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
                 p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr3(i) * UnitY)
                 StickGraph(Graph, p1, q1, p2, q2, Color.Black)
