@@ -150,7 +150,7 @@ Public Class Form3
         p2 = New Point(xo, Boxh - (yo + Yl))
         g.DrawLine(myp, p1, p2)
 
-        For no = 1 To 12
+        For no = 1 To NoHgt * NoWid
             For i = 1 To NofVariable
                 DummyY(no, i) = P(no, i)
             Next i
@@ -248,7 +248,7 @@ Public Class Form3
 
         ' Spaces the axis for the widest possible sum of 12 charts, so adding charts never moves
         ' existing bars.
-        UnitX = Xl * 0.9 / (NofVariable * 12)
+        UnitX = Xl * 0.9 / (NofVariable * NoHgt * NoWid)
 
 
         For no = PicNo To PicNo * NofVariable
