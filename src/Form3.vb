@@ -67,7 +67,7 @@ Public Class Form3
 
 
         'パラメータセット
-        Dim MyUnif(10) As Double
+        Dim MyFreq(10) As Double
         Dim npoi As Integer = 100
         NofVariable = 10
 
@@ -79,28 +79,28 @@ Public Class Form3
         Dim no As Integer = Int(Rnd() * 6) + 1
 
         If no = 1 Then
-            GenDis01(npoi, MyUnif, NofVariable)
+            GenDis01(npoi, MyFreq, NofVariable)
         ElseIf no = 2 Then
-            GenDis02(npoi, MyUnif, NofVariable)
+            GenDis02(npoi, MyFreq, NofVariable)
         ElseIf no = 3 Then
-            GenDis03(npoi, MyUnif, NofVariable)
+            GenDis03(npoi, MyFreq, NofVariable)
         ElseIf no = 4 Then
-            GenDis04(npoi, MyUnif, NofVariable)
+            GenDis04(npoi, MyFreq, NofVariable)
         ElseIf no = 5 Then
-            GenDis05(npoi, MyUnif, NofVariable)
+            GenDis05(npoi, MyFreq, NofVariable)
         Else
-            GenDis06(npoi, MyUnif, NofVariable)
+            GenDis06(npoi, MyFreq, NofVariable)
         End If
 
         g = Pic(PicNo).creategraphics
 
 
-        ' MyUnif is 0-based; P is stored 1-based so that value k lands at index k.
+        ' MyFreq is 0-based; P is stored 1-based so that value k lands at index k.
         For i = 0 To NofVariable - 1
-            P(PicNo, i + 1) = MyUnif(i)
+            P(PicNo, i + 1) = MyFreq(i)
         Next i
 
-        DrawFreq(PicNo, MyUnif, NofVariable, g, Pic(PicNo))
+        DrawFreq(PicNo, MyFreq, NofVariable, g, Pic(PicNo))
         g.Dispose()
 
 
