@@ -172,7 +172,7 @@ Module Module2
         AxsAa = New Point(xo + Xl, Boxh - yo)
         g.DrawLine(pn, AxsO, AxsAa)
         Dim I, J, K As Integer
-        Dim X, Y, YY As Double
+        Dim X, Y As Double
         '-------y方向のUnitを決定
         Y = -999
         For I = 1 To NofVar

@@ -139,7 +139,7 @@ Module Module3
         pn = New Pen(Color.FromArgb(255, 150, 150, 150), 2)
         pn.DashStyle = Drawing2D.DashStyle.Dash
 
-        Dim I, J As Integer
+        Dim I As Integer
         Dim uu, vv As Double
 
         '------day grid
