@@ -72,25 +72,25 @@ Module Module3
         Dim br As New SolidBrush(Color.Blue)
 
         '------x axis
-        Dim Q1, A As Double
+        Dim vcx, vcy As Double
         Dim vcu, vcv, vcz As Double
-        Dim AxsQ, AxsAa As Point
+        Dim AxsO, AxsAa As Point
         Dim cap As String
         Dim WX, WY As Integer
 
         ' --------------------------
         '-----x軸
-        Q1 = 1.0 : A = 0.0 : vcz = 0.0
+        vcx = 1.0 : vcy = 0.0 : vcz = 0.0
         ' Screen offset of a 3D point is (p·u, p·v). Screen y is then flipped against Boxh.
-        vcu = Q1 * ux + A * uy + vcz * uz
-        vcv = Q1 * vx + A * vy + vcz * vz
+        vcu = vcx * ux + vcy * uy + vcz * uz
+        vcv = vcx * vx + vcy * vy + vcz * vz
 
         Dim scaleX = vcu * Xl
         Dim scaleY = vcv * Xl
 
-        AxsQ = New Point(xo, Boxh - yo)
+        AxsO = New Point(xo, Boxh - yo)
         AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
-        g.DrawLine(pn, AxsQ, AxsAa)
+        g.DrawLine(pn, AxsO, AxsAa)
 
         WX = scaleX + xo - 40
         WY = Boxh - (yo + scaleY - 20)
@@ -99,14 +99,14 @@ Module Module3
 
         ' ---------------------------
         '------y 軸
-        Q1 = 0.0 : A = 1.0 : vcz = 0.0
-        vcu = Q1 * ux + A * uy + vcz * uz
-        vcv = Q1 * vx + A * vy + vcz * vz
+        vcx = 0.0 : vcy = 1.0 : vcz = 0.0
+        vcu = vcx * ux + vcy * uy + vcz * uz
+        vcv = vcx * vx + vcy * vy + vcz * vz
 
         scaleX = vcu * Yl : scaleY = vcv * Yl
-        AxsQ = New Point(xo, Boxh - yo)
+        AxsO = New Point(xo, Boxh - yo)
         AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
-        g.DrawLine(pn, AxsQ, AxsAa)
+        g.DrawLine(pn, AxsO, AxsAa)
 
         WX = scaleX + xo - 150
         WY = Boxh - (yo + scaleY + 30)
@@ -116,14 +116,14 @@ Module Module3
 
         ' --------------------------
         '-----z軸
-        Q1 = 0.0 : A = 0.0 : vcz = 1.0
-        vcu = Q1 * ux + A * uy + vcz * uz
-        vcv = Q1 * vx + A * vy + vcz * vz
+        vcx = 0.0 : vcy = 0.0 : vcz = 1.0
+        vcu = vcx * ux + vcy * uy + vcz * uz
+        vcv = vcx * vx + vcy * vy + vcz * vz
 
         scaleX = vcu * Zl : scaleY = vcv * Zl
-        AxsQ = New Point(xo, Boxh - yo)
+        AxsO = New Point(xo, Boxh - yo)
         AxsAa = New Point(scaleX + xo, Boxh - (scaleY + yo))
-        g.DrawLine(pn, AxsQ, AxsAa)
+        g.DrawLine(pn, AxsO, AxsAa)
 
         WX = scaleX + xo - 50
         WY = Boxh - (yo + scaleY + 20)
@@ -144,24 +144,24 @@ Module Module3
 
         '------day grid
         For I = 1 To Ncase
-            Q1 = I : A = 0 : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            vcx = I : vcy = 0 : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
-            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
-            Q1 = I : A = Ncase : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            AxsO = New Point(xo + uu, Boxh - (yo + vv))
+            vcx = I : vcy = Ncase : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
             AxsAa = New Point(xo + uu, Boxh - (yo + vv))
-            g.DrawLine(pn, AxsQ, AxsAa)
+            g.DrawLine(pn, AxsO, AxsAa)
         Next I
 
         '------CAPTION 1
         For I = 0 To Ncase
-            Q1 = I : A = 0 : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            vcx = I : vcy = 0 : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
             WX = xo + uu - 15 : WY = (Boxh - (yo + vv)) + 5
             cap = I
@@ -169,20 +169,20 @@ Module Module3
         Next I
 
         For I = 1 To Ncase
-            Q1 = 0 : A = I : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            vcx = 0 : vcy = I : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
             WX = xo + uu : WY = (Boxh - (yo + vv)) - 30
             cap = I
             g.DrawString(cap, fnt, br, WX, WY)
-            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
-            Q1 = Ncase : A = I : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            AxsO = New Point(xo + uu, Boxh - (yo + vv))
+            vcx = Ncase : vcy = I : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
             AxsAa = New Point(xo + uu, Boxh - (yo + vv))
-            g.DrawLine(pn, AxsQ, AxsAa)
+            g.DrawLine(pn, AxsO, AxsAa)
         Next I
         pn.Dispose() : fnt.Dispose() : br.Dispose()
 
@@ -195,10 +195,10 @@ Module Module3
         Dim fnt As New Font("MS UI Gothic", 10.0)
         Dim br As New SolidBrush(Color.Blue)
         Dim I, J As Integer
-        Dim Q1, A, vcz As Double
+        Dim vcx, vcy, vcz As Double
         Dim vcu, vcv As Double
         Dim uu, vv As Double
-        Dim AxsQ, AxsAa As Point
+        Dim AxsO, AxsAa As Point
         Dim pn As Pen
         ' ------------------Total Prob
         For I = 0 To 15
@@ -211,19 +211,19 @@ Module Module3
 
         For I = 0 To 15
             '---
-            Q1 = 0 : A = I : vcz = 0
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            vcx = 0 : vcy = I : vcz = 0
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
-            AxsQ = New Point(xo + uu, Boxh - (yo + vv))
+            AxsO = New Point(xo + uu, Boxh - (yo + vv))
             '---
-            Q1 = 0 : A = I : vcz = TotalProb(I) * ScaleCoef * 0.6
-            vcu = Q1 * ux + A * uy + vcz * uz
-            vcv = Q1 * vx + A * vy + vcz * vz
+            vcx = 0 : vcy = I : vcz = TotalProb(I) * ScaleCoef * 0.6
+            vcu = vcx * ux + vcy * uy + vcz * uz
+            vcv = vcx * vx + vcy * vy + vcz * vz
             uu = vcu * Dx : vv = vcv * Dy
             AxsAa = New Point(xo + uu, Boxh - (yo + vv))
             '---
-            g.DrawLine(pn, AxsQ, AxsAa)
+            g.DrawLine(pn, AxsO, AxsAa)
         Next I
         pn.Dispose() : fnt.Dispose() : br.Dispose()
 
