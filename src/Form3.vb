@@ -1,4 +1,3 @@
-Imports System.Drawing.Drawing2D
 Public Class Form3
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
