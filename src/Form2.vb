@@ -1,8 +1,8 @@
 Public Class Form2
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Dim Pr(20) As Double
-        Dim Poi As Point
-        Dim Doi As Point
+        Dim AxsAa As Point
+        Dim AxsO As Point
         Dim Penj As Pen
         Dim Font As Font
         Dim BrushJi As SolidBrush
@@ -44,16 +44,16 @@ Public Class Form2
             UnitY = Yl * 0.8 / UnV
             ' Screen y grows downward, so heights are subtracted from Boxh to draw upward from the
             ' baseline.
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             Dim suc As String
             Dim s1, t1 As Integer
             suc = "変数"
             s1 = xo + Xl
             t1 = Boxh - (yo - 5)
             Graph.DrawString(suc, Font, BrushJi, s1, t1)
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             suc = "確率"
             s1 = xo - 10
             t1 = Boxh - (yo + Yl + 15)
@@ -107,8 +107,8 @@ Public Class Form2
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Dim Pr(20) As Double
-        Dim Poi As Point
-        Dim Doi As Point
+        Dim AxsAa As Point
+        Dim AxsO As Point
         Dim Penj As Pen
         Dim Font As Font
         Dim BrushJi As SolidBrush
@@ -140,16 +140,16 @@ Public Class Form2
                 If Pr(i) > UnV Then UnV = Pr(i)
             Next i
             UnitY = Yl * 0.8 / UnV
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             Dim suc As String
             Dim s1, t1 As Integer
             suc = "変数"
             s1 = xo + Xl
             t1 = Boxh - (yo - 5)
             Graph.DrawString(suc, Font, BrushJi, s1, t1)
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             suc = "確率"
             s1 = xo - 10
             t1 = Boxh - (yo + Yl + 15)
@@ -174,8 +174,8 @@ Public Class Form2
         End With
     End Sub
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
-        Dim Poi As Point
-        Dim Doi As Point
+        Dim AxsAa As Point
+        Dim AxsO As Point
         Dim Penj As Pen
         Dim Font As Font
         Dim BrushJi As SolidBrush
@@ -245,14 +245,14 @@ Public Class Form2
                 End If
             Next i
             UnitY = Yl * 0.8 / UnV
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             suc = "変数"
             s1 = xo + Xl - 10
             t1 = Boxh - (yo - 5)
             Graph.DrawString(suc, Font, BrushJi, s1, t1)
-            Doi = New Point(xo, Boxh - yo) : Poi = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, Doi, Poi)
+            AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
+            Graph.DrawLine(Penj, AxsO, AxsAa)
             suc = "確率"
             s1 = xo - 10
             t1 = Boxh - (yo + Yl + 15)
