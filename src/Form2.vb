@@ -46,18 +46,18 @@ Public Class Form2
             ' baseline.
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            Dim suc As String
-            Dim s1, t1 As Integer
-            suc = "変数"
-            s1 = xo + Xl
-            t1 = Boxh - (yo - 5)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            Dim cap As String
+            Dim WX, WY As Integer
+            cap = "変数"
+            WX = xo + Xl
+            WY = Boxh - (yo - 5)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            suc = "確率"
-            s1 = xo - 10
-            t1 = Boxh - (yo + Yl + 15)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            cap = "確率"
+            WX = xo - 10
+            WY = Boxh - (yo + Yl + 15)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             Dim p1, p2 As Integer, q1, q2 As Integer
             For i = 1 To NofV
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
@@ -65,10 +65,10 @@ Public Class Form2
                 ' a gap.
                 p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr(i) * UnitY)
                 StickGraph(Graph, p1, q1, p2, q2, Color.Red)
-                suc = i
-                s1 = xo + (i - 1 + 0.2) * UnitX
-                t1 = Boxh - (yo - 5)
-                Graph.DrawString(suc, Font, BrushJi, s1, t1)
+                cap = i
+                WX = xo + (i - 1 + 0.2) * UnitX
+                WY = Boxh - (yo - 5)
+                Graph.DrawString(cap, Font, BrushJi, WX, WY)
             Next i
             ' With was evaluated once, so its members still refer to PictureBox1 after Box is
             ' reassigned.
@@ -76,8 +76,8 @@ Public Class Form2
             Box.items.add("変数　確率")
             For i = 1 To NofV
                 ' The list shows two decimals, but the chart uses the unrounded value.
-                suc = i & "       " & Math.Round(Pr(i), 2)
-                Box.items.add(suc)
+                cap = i & "       " & Math.Round(Pr(i), 2)
+                Box.items.add(cap)
             Next i
             Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
@@ -142,33 +142,33 @@ Public Class Form2
             UnitY = Yl * 0.8 / UnV
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            Dim suc As String
-            Dim s1, t1 As Integer
-            suc = "変数"
-            s1 = xo + Xl
-            t1 = Boxh - (yo - 5)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            Dim cap As String
+            Dim WX, WY As Integer
+            cap = "変数"
+            WX = xo + Xl
+            WY = Boxh - (yo - 5)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            suc = "確率"
-            s1 = xo - 10
-            t1 = Boxh - (yo + Yl + 15)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            cap = "確率"
+            WX = xo - 10
+            WY = Boxh - (yo + Yl + 15)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             Dim p1, p2 As Integer, q1, q2 As Integer
             For i = 1 To NofV
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
                 p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr(i) * UnitY)
                 StickGraph(Graph, p1, q1, p2, q2, Color.Blue)
-                suc = i
-                s1 = xo + (i - 1 + 0.2) * UnitX
-                t1 = Boxh - (yo - 5)
-                Graph.DrawString(suc, Font, BrushJi, s1, t1)
+                cap = i
+                WX = xo + (i - 1 + 0.2) * UnitX
+                WY = Boxh - (yo - 5)
+                Graph.DrawString(cap, Font, BrushJi, WX, WY)
             Next i
             Box = ListBox2
             Box.items.add("変数　確率")
             For i = 1 To NofV
-                suc = i & "       " & Math.Round(Pr(i), 2)
-                Box.items.add(suc)
+                cap = i & "       " & Math.Round(Pr(i), 2)
+                Box.items.add(cap)
             Next i
             Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
@@ -181,7 +181,7 @@ Public Class Form2
         Dim BrushJi As SolidBrush
         Dim Graph As Graphics
         Dim p1 As Integer, p2 As Integer, q1 As Integer, q2 As Integer
-        Dim suc As String, s1 As Integer, t1 As Integer
+        Dim cap As String, WX As Integer, WY As Integer
         Dim Box As Object
         Box = PictureBox3
         With Box
@@ -247,25 +247,25 @@ Public Class Form2
             UnitY = Yl * 0.8 / UnV
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            suc = "変数"
-            s1 = xo + Xl - 10
-            t1 = Boxh - (yo - 5)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            cap = "変数"
+            WX = xo + Xl - 10
+            WY = Boxh - (yo - 5)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
             Graph.DrawLine(Penj, AxsO, AxsAa)
-            suc = "確率"
-            s1 = xo - 10
-            t1 = Boxh - (yo + Yl + 15)
-            Graph.DrawString(suc, Font, BrushJi, s1, t1)
+            cap = "確率"
+            WX = xo - 10
+            WY = Boxh - (yo + Yl + 15)
+            Graph.DrawString(cap, Font, BrushJi, WX, WY)
             ' Starts at 2 because no sum can be 1, which leaves the first slot of the axis empty.
             For i = 2 To NofV3
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
                 p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr3(i) * UnitY)
                 StickGraph(Graph, p1, q1, p2, q2, Color.Black)
-                suc = i
-                s1 = xo + (i - 1 + 0.2) * UnitX
-                t1 = Boxh - (yo - 5)
-                Graph.DrawString(suc, Font, BrushJi, s1, t1)
+                cap = i
+                WX = xo + (i - 1 + 0.2) * UnitX
+                WY = Boxh - (yo - 5)
+                Graph.DrawString(cap, Font, BrushJi, WX, WY)
             Next i
             Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
         End With
