@@ -3,9 +3,9 @@ Public Class Form2
         Dim Pr(20) As Double
         Dim AxsAa As Point
         Dim AxsO As Point
-        Dim Penj As Pen
+        Dim pn As Pen
         Dim Font As Font
-        Dim BrushJi As SolidBrush
+        Dim br As SolidBrush
         Dim Graph As Graphics
         Dim pType As Integer, NofV As Integer
         Dim UnV As Double
@@ -14,9 +14,9 @@ Public Class Form2
         Box = PictureBox1
         With Box
             Graph = .creategraphics
-            Penj = New Pen(Color.Black, 1)
+            pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 14)
-            BrushJi = New SolidBrush(Color.Blue)
+            br = New SolidBrush(Color.Blue)
             Graph.Clear(.backcolor)
             ListBox1.Items.Clear()
             Boxh = .Height : Boxw = .Width
@@ -45,19 +45,19 @@ Public Class Form2
             ' Screen y grows downward, so heights are subtracted from Boxh to draw upward from the
             ' baseline.
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             Dim cap As String
             Dim WX, WY As Integer
             cap = "変数"
             WX = xo + Xl
             WY = Boxh - (yo - 5)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             cap = "確率"
             WX = xo - 10
             WY = Boxh - (yo + Yl + 15)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             Dim p1, p2 As Integer, q1, q2 As Integer
             For i = 1 To NofV
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
@@ -68,7 +68,7 @@ Public Class Form2
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
-                Graph.DrawString(cap, Font, BrushJi, WX, WY)
+                Graph.DrawString(cap, Font, br, WX, WY)
             Next i
             ' With was evaluated once, so its members still refer to PictureBox1 after Box is
             ' reassigned.
@@ -79,7 +79,7 @@ Public Class Form2
                 cap = i & "       " & Math.Round(Pr(i), 2)
                 Box.items.add(cap)
             Next i
-            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
+            Graph.Dispose() : pn.Dispose() : Font.Dispose() : br.Dispose()
         End With
     End Sub
 
@@ -109,9 +109,9 @@ Public Class Form2
         Dim Pr(20) As Double
         Dim AxsAa As Point
         Dim AxsO As Point
-        Dim Penj As Pen
+        Dim pn As Pen
         Dim Font As Font
-        Dim BrushJi As SolidBrush
+        Dim br As SolidBrush
         Dim Graph As Graphics
         Dim pType As Integer, NofV As Integer
         Dim UnV As Double
@@ -120,9 +120,9 @@ Public Class Form2
         Box = PictureBox2
         With Box
             Graph = .creategraphics
-            Penj = New Pen(Color.Black, 1)
+            pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 14)
-            BrushJi = New SolidBrush(Color.Blue)
+            br = New SolidBrush(Color.Blue)
             Graph.Clear(.backcolor)
             ListBox2.Items.Clear()
             Boxh = .Height : Boxw = .Width
@@ -141,19 +141,19 @@ Public Class Form2
             Next i
             UnitY = Yl * 0.8 / UnV
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             Dim cap As String
             Dim WX, WY As Integer
             cap = "変数"
             WX = xo + Xl
             WY = Boxh - (yo - 5)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             cap = "確率"
             WX = xo - 10
             WY = Boxh - (yo + Yl + 15)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             Dim p1, p2 As Integer, q1, q2 As Integer
             For i = 1 To NofV
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
@@ -162,7 +162,7 @@ Public Class Form2
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
-                Graph.DrawString(cap, Font, BrushJi, WX, WY)
+                Graph.DrawString(cap, Font, br, WX, WY)
             Next i
             Box = ListBox2
             Box.items.add("変数　確率")
@@ -170,15 +170,15 @@ Public Class Form2
                 cap = i & "       " & Math.Round(Pr(i), 2)
                 Box.items.add(cap)
             Next i
-            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
+            Graph.Dispose() : pn.Dispose() : Font.Dispose() : br.Dispose()
         End With
     End Sub
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         Dim AxsAa As Point
         Dim AxsO As Point
-        Dim Penj As Pen
+        Dim pn As Pen
         Dim Font As Font
-        Dim BrushJi As SolidBrush
+        Dim br As SolidBrush
         Dim Graph As Graphics
         Dim p1 As Integer, p2 As Integer, q1 As Integer, q2 As Integer
         Dim cap As String, WX As Integer, WY As Integer
@@ -186,9 +186,9 @@ Public Class Form2
         Box = PictureBox3
         With Box
             Graph = .creategraphics
-            Penj = New Pen(Color.Black, 1)
+            pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 12, FontStyle.Bold)
-            BrushJi = New SolidBrush(Color.Blue)
+            br = New SolidBrush(Color.Blue)
             Graph.Clear(.backcolor)
             Boxh = .Height : Boxw = .Width
             xo = 2 / 10 * Boxw : yo = 2 / 10 * Boxh : Xl = 6 / 10 * Boxw : Yl = 6 / 10 * Boxh
@@ -246,17 +246,17 @@ Public Class Form2
             Next i
             UnitY = Yl * 0.8 / UnV
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo + Xl, Boxh - yo)
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             cap = "変数"
             WX = xo + Xl - 10
             WY = Boxh - (yo - 5)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             AxsO = New Point(xo, Boxh - yo) : AxsAa = New Point(xo, Boxh - (yo + Yl))
-            Graph.DrawLine(Penj, AxsO, AxsAa)
+            Graph.DrawLine(pn, AxsO, AxsAa)
             cap = "確率"
             WX = xo - 10
             WY = Boxh - (yo + Yl + 15)
-            Graph.DrawString(cap, Font, BrushJi, WX, WY)
+            Graph.DrawString(cap, Font, br, WX, WY)
             ' Starts at 2 because no sum can be 1, which leaves the first slot of the axis empty.
             For i = 2 To NofV3
                 p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
@@ -265,9 +265,9 @@ Public Class Form2
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
-                Graph.DrawString(cap, Font, BrushJi, WX, WY)
+                Graph.DrawString(cap, Font, br, WX, WY)
             Next i
-            Graph.Dispose() : Penj.Dispose() : Font.Dispose() : BrushJi.Dispose()
+            Graph.Dispose() : pn.Dispose() : Font.Dispose() : br.Dispose()
         End With
     End Sub
 
