@@ -10,9 +10,7 @@ Public Class Form2
         Dim pType As Integer, NofV As Integer
         Dim UnV As Double
         Dim i As Integer
-        Dim Box As Object
-        Box = PictureBox1
-        With Box
+        With PictureBox1
             Graph = .creategraphics
             pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 14)
@@ -70,14 +68,11 @@ Public Class Form2
                 WY = Boxh - (yo - 5)
                 Graph.DrawString(cap, Font, br, WX, WY)
             Next i
-            ' With was evaluated once, so its members still refer to PictureBox1 after Box is
-            ' reassigned.
-            Box = ListBox1
-            Box.items.add("変数　確率")
+            ListBox1.Items.Add("変数　確率")
             For i = 1 To NofV
                 ' The list shows two decimals, but the chart uses the unrounded value.
                 cap = i & "       " & Math.Round(Pr(i), 2)
-                Box.items.add(cap)
+                ListBox1.Items.Add(cap)
             Next i
             Graph.Dispose() : pn.Dispose() : Font.Dispose() : br.Dispose()
         End With
@@ -116,9 +111,7 @@ Public Class Form2
         Dim pType As Integer, NofV As Integer
         Dim UnV As Double
         Dim i As Integer
-        Dim Box As Object
-        Box = PictureBox2
-        With Box
+        With PictureBox2
             Graph = .creategraphics
             pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 14)
@@ -164,11 +157,10 @@ Public Class Form2
                 WY = Boxh - (yo - 5)
                 Graph.DrawString(cap, Font, br, WX, WY)
             Next i
-            Box = ListBox2
-            Box.items.add("変数　確率")
+            ListBox2.Items.Add("変数　確率")
             For i = 1 To NofV
                 cap = i & "       " & Math.Round(Pr(i), 2)
-                Box.items.add(cap)
+                ListBox2.Items.Add(cap)
             Next i
             Graph.Dispose() : pn.Dispose() : Font.Dispose() : br.Dispose()
         End With
@@ -182,9 +174,7 @@ Public Class Form2
         Dim Graph As Graphics
         Dim p1 As Integer, p2 As Integer, q1 As Integer, q2 As Integer
         Dim cap As String, WX As Integer, WY As Integer
-        Dim Box As Object
-        Box = PictureBox3
-        With Box
+        With PictureBox3
             Graph = .creategraphics
             pn = New Pen(Color.Black, 1)
             Font = New Font("MS UI Gothic", 12, FontStyle.Bold)
