@@ -56,13 +56,13 @@ Public Class Form2
             WX = xo - 10
             WY = Boxh - (yo + Yl + 15)
             Graph.DrawString(cap, Font, br, WX, WY)
-            Dim p1, p2 As Integer, q1, q2 As Integer
+            Dim x1, x2 As Integer, y1, y2 As Integer
             For i = 1 To NofV
-                p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
+                x1 = xo + (i - 1) * UnitX : y1 = Boxh - yo
                 ' The right edge stops 8 pixels short of the next slot, so neighbouring bars leave
                 ' a gap.
-                p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr(i) * UnitY)
-                StickGraph(Graph, p1, q1, p2, q2, Color.Red)
+                x2 = xo + i * UnitX - 8 : y2 = Boxh - (yo + Pr(i) * UnitY)
+                StickGraph(Graph, x1, y1, x2, y2, Color.Red)
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
@@ -147,11 +147,11 @@ Public Class Form2
             WX = xo - 10
             WY = Boxh - (yo + Yl + 15)
             Graph.DrawString(cap, Font, br, WX, WY)
-            Dim p1, p2 As Integer, q1, q2 As Integer
+            Dim x1, x2 As Integer, y1, y2 As Integer
             For i = 1 To NofV
-                p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
-                p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr(i) * UnitY)
-                StickGraph(Graph, p1, q1, p2, q2, Color.Blue)
+                x1 = xo + (i - 1) * UnitX : y1 = Boxh - yo
+                x2 = xo + i * UnitX - 8 : y2 = Boxh - (yo + Pr(i) * UnitY)
+                StickGraph(Graph, x1, y1, x2, y2, Color.Blue)
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
@@ -172,7 +172,7 @@ Public Class Form2
         Dim Font As Font
         Dim br As SolidBrush
         Dim Graph As Graphics
-        Dim p1 As Integer, p2 As Integer, q1 As Integer, q2 As Integer
+        Dim x1 As Integer, x2 As Integer, y1 As Integer, y2 As Integer
         Dim cap As String, WX As Integer, WY As Integer
         With PictureBox3
             Graph = .creategraphics
@@ -249,9 +249,9 @@ Public Class Form2
             Graph.DrawString(cap, Font, br, WX, WY)
             ' Starts at 2 because no sum can be 1, which leaves the first slot of the axis empty.
             For i = 2 To NofV3
-                p1 = xo + (i - 1) * UnitX : q1 = Boxh - yo
-                p2 = xo + i * UnitX - 8 : q2 = Boxh - (yo + Pr3(i) * UnitY)
-                StickGraph(Graph, p1, q1, p2, q2, Color.Black)
+                x1 = xo + (i - 1) * UnitX : y1 = Boxh - yo
+                x2 = xo + i * UnitX - 8 : y2 = Boxh - (yo + Pr3(i) * UnitY)
+                StickGraph(Graph, x1, y1, x2, y2, Color.Black)
                 cap = i
                 WX = xo + (i - 1 + 0.2) * UnitX
                 WY = Boxh - (yo - 5)
