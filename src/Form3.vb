@@ -115,13 +115,13 @@ Public Class Form3
 
         Dim Y As Double
         Dim HistoSum(200) As Double
-        Dim HH(200) As Double
+        Dim NextProb(200) As Double
 
         Dim x1, x2, y1, y2 As Integer
 
         ' This array holds at most 12 charts of up to 15 values, so NofVariable must stay at 15 or
         ' less.
-        Dim DummyY(12, 15) As Double
+        Dim Prob(12, 15) As Double
         Dim sum As Double
 
 
@@ -151,7 +151,7 @@ Public Class Form3
 
         For no = 1 To NoHgt * NoWid
             For i = 1 To NofVariable
-                DummyY(no, i) = P(no, i)
+                Prob(no, i) = P(no, i)
             Next i
         Next no
 
@@ -159,31 +159,31 @@ Public Class Form3
         For no = 1 To PicNo
             sum = 0
             For i = 1 To NofVariable
-                sum = sum + DummyY(no, i)
+                sum = sum + Prob(no, i)
             Next i
 
 
             For i = 1 To NofVariable
-                DummyY(no, i) = DummyY(no, i) / sum
+                Prob(no, i) = Prob(no, i) / sum
             Next i
         Next no
 
-        Dim NowOne As Integer
-        Dim YY(200) As Double
+        Dim j As Integer
+        Dim PrevSum(200) As Double
 
 
         For no = 0 To 200
-            YY(no) = 0
+            PrevSum(no) = 0
         Next no
 
         If PicNo = 1 Then
             For i = 1 To NofVariable
-                HistoSum(i) = DummyY(1, i)
+                HistoSum(i) = Prob(1, i)
             Next i
         Else
             For i = 1 To NofVariable
-                YY(i) = DummyY(1, i)
-                HH(i) = DummyY(2, i)
+                PrevSum(i) = Prob(1, i)
+                NextProb(i) = Prob(2, i)
             Next i
 
             ' Values run 1..N, so the sum of two runs 2..2N; for example, two charts of 10 values
@@ -191,9 +191,9 @@ Public Class Form3
             For no = 2 To 2 * NofVariable
                 HistoSum(no) = 0
                 For i = 1 To NofVariable
-                    NowOne = no - i
-                    If NowOne > 0 And NowOne <= NofVariable Then
-                        HistoSum(no) = HistoSum(no) + YY(i) * HH(NowOne)
+                    j = no - i
+                    If j > 0 And j <= NofVariable Then
+                        HistoSum(no) = HistoSum(no) + PrevSum(i) * NextProb(j)
                     End If
                 Next i
             Next no
@@ -201,29 +201,29 @@ Public Class Form3
             If PicNo > 2 Then
 
                 For total = 3 To PicNo
-                    ' YY is zeroed so that the previous sum, which reads from it, contains no
+                    ' PrevSum is zeroed so that the previous sum, which reads from it, contains no
                     ' leftover values.
                     For no = 1 To total * NofVariable
-                        YY(no) = 0
+                        PrevSum(no) = 0
                     Next no
 
 
 
                     For no = total - 1 To (total - 1) * NofVariable
-                        YY(no) = HistoSum(no)
+                        PrevSum(no) = HistoSum(no)
                     Next no
 
                     For no = 1 To NofVariable
-                        HH(no) = DummyY(total, no)
+                        NextProb(no) = Prob(total, no)
                     Next no
 
 
                     For no = total To total * NofVariable
                         HistoSum(no) = 0
                         For i = total - 1 To (total - 1) * NofVariable
-                            NowOne = no - i
-                            If (NowOne > 0 And NowOne <= NofVariable) Then
-                                HistoSum(no) = HistoSum(no) + YY(i) * HH(NowOne)
+                            j = no - i
+                            If (j > 0 And j <= NofVariable) Then
+                                HistoSum(no) = HistoSum(no) + PrevSum(i) * NextProb(j)
                             End If
                         Next i
                     Next no
