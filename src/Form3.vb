@@ -139,15 +139,15 @@ Public Class Form3
         Yl = Boxh * 0.6
 
         ' X軸オブジェクトの表示
-        Dim p1, p2 As Point
-        p1 = New Point(xo, Boxh - yo)
-        p2 = New Point(xo + Xl, Boxh - yo)
-        g.DrawLine(myp, p1, p2)
+        Dim AxsO, AxsAa As Point
+        AxsO = New Point(xo, Boxh - yo)
+        AxsAa = New Point(xo + Xl, Boxh - yo)
+        g.DrawLine(myp, AxsO, AxsAa)
 
         ' Y軸オブジェクトの表示
-        p1 = New Point(xo, Boxh - yo)
-        p2 = New Point(xo, Boxh - (yo + Yl))
-        g.DrawLine(myp, p1, p2)
+        AxsO = New Point(xo, Boxh - yo)
+        AxsAa = New Point(xo, Boxh - (yo + Yl))
+        g.DrawLine(myp, AxsO, AxsAa)
 
         For no = 1 To NoHgt * NoWid
             For i = 1 To NofVariable
