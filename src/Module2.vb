@@ -53,16 +53,16 @@ Module Module2
     End Sub
     '----------3頂点の分布 plραin7 KOK.BAS　より
 
-    Sub GenDis02(ByVal N As Integer, ByRef P() As Double, ByVal Nov As Integer)
+    Sub GenDis02(ByVal N As Integer, ByRef P() As Double, ByVal NoV As Integer)
         Dim I, J, K, M As Integer
         Dim X, Y, YY As Double
-        For I = 0 To Nov
+        For I = 0 To NoV
             P(I) = 0.0
         Next I
         J = 1
         M = 7
         Do While J <= N
-            X = Nov * Rnd()
+            X = NoV * Rnd()
             Y = 7.0 - 0.5 * X
             YY = M * Rnd()
             If YY <= Y Then
@@ -73,16 +73,16 @@ Module Module2
         Loop
     End Sub
     '----------2頂点の分布
-    Sub GenDis03(ByVal N As Integer, ByRef P() As Double, ByVal Nov As Integer)
+    Sub GenDis03(ByVal N As Integer, ByRef P() As Double, ByVal NoV As Integer)
         Dim I, J, K, M As Integer
         Dim X, Y, YY As Double
-        For I = 0 To Nov
+        For I = 0 To NoV
             P(I) = 0.0
         Next I
         J = 1
         M = 8
         Do While J <= N
-            X = Nov * Rnd()
+            X = NoV * Rnd()
             ' Lowest at X=5 (Y=5) and highest at the ends: X=0 gives 7.5, kept 7.5 of 8 times.
             Y = 5 + (X - 5) * (X - 5) / 10
             YY = M * Rnd()
@@ -94,16 +94,16 @@ Module Module2
         Loop
     End Sub
     '----------------------------------1頂点の分布
-    Sub GenDis04(ByVal N As Integer, ByRef P() As Double, ByVal Nov As Integer)
+    Sub GenDis04(ByVal N As Integer, ByRef P() As Double, ByVal NoV As Integer)
         Dim I, J, K, M As Integer
         Dim X, Y, YY As Double
-        For I = 0 To Nov
+        For I = 0 To NoV
             P(I) = 0.0
         Next I
         J = 1
         M = 4
         Do While J <= N
-            X = Nov * Rnd()
+            X = NoV * Rnd()
             ' Peak 4 at X=5. At X=0, Y is 4 - 25/6, about -0.17, so draws there are always
             ' rejected.
             Y = 4 - (X - 5) * (X - 5) / 6
@@ -116,16 +116,16 @@ Module Module2
         Loop
     End Sub
     '--------------中央ピークの分布
-    Sub GenDis05(ByVal N As Integer, ByRef P() As Double, ByVal Nov As Integer)
+    Sub GenDis05(ByVal N As Integer, ByRef P() As Double, ByVal NoV As Integer)
         Dim I, J, K, M As Integer
         Dim X, Y, YY As Double
-        For I = 0 To Nov
+        For I = 0 To NoV
             P(I) = 0.0
         Next I
         J = 1
         M = 5
         Do While J <= N
-            X = Nov * Rnd()
+            X = NoV * Rnd()
             Y = 3 + (X - 7) * (X - 7) / 20
             YY = M * Rnd()
             If YY <= Y Then
@@ -136,16 +136,16 @@ Module Module2
         Loop
     End Sub
     '--------------------------端のピークの分布
-    Sub GenDis06(ByVal N As Integer, ByRef P() As Double, ByVal Nov As Integer)
+    Sub GenDis06(ByVal N As Integer, ByRef P() As Double, ByVal NoV As Integer)
         Dim I, J, K, M As Integer
         Dim X, Y, YY As Double
-        For I = 0 To Nov
+        For I = 0 To NoV
             P(I) = 0.0
         Next I
         J = 1
         M = 8
         Do While J <= N
-            X = Nov * Rnd()
+            X = NoV * Rnd()
             Y = 8 - (X - 3) * (X - 3) / 8
             YY = M * Rnd()
             If YY <= Y Then
